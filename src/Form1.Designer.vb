@@ -43,6 +43,10 @@ Partial Class Form1
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Label15 = New System.Windows.Forms.Label()
         Me.Label16 = New System.Windows.Forms.Label()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.ActiveDesktopFixToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.UnToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
         'Label1
@@ -159,6 +163,22 @@ Partial Class Form1
         Me.Label16.Name = "Label16"
         Me.Label16.UseMnemonic = False
         '
+        'MenuStrip1
+        '
+        resources.ApplyResources(Me.MenuStrip1, "MenuStrip1")
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ActiveDesktopFixToolStripMenuItem, Me.UnToolStripMenuItem})
+        Me.MenuStrip1.Name = "MenuStrip1"
+        '
+        'ActiveDesktopFixToolStripMenuItem
+        '
+        Me.ActiveDesktopFixToolStripMenuItem.Name = "ActiveDesktopFixToolStripMenuItem"
+        resources.ApplyResources(Me.ActiveDesktopFixToolStripMenuItem, "ActiveDesktopFixToolStripMenuItem")
+        '
+        'UnToolStripMenuItem
+        '
+        Me.UnToolStripMenuItem.Name = "UnToolStripMenuItem"
+        resources.ApplyResources(Me.UnToolStripMenuItem, "UnToolStripMenuItem")
+        '
         'Form1
         '
         resources.ApplyResources(Me, "$this")
@@ -182,10 +202,14 @@ Partial Class Form1
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.MainMenuStrip = Me.MenuStrip1
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "Form1"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
@@ -209,6 +233,9 @@ Partial Class Form1
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents ActiveDesktopFixToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
 
 End Class

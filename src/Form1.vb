@@ -46,7 +46,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ActiveDesktopFixToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ActiveDesktopFixToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ActiveDesktopFixToolStripMenuItem.Click
 
         'This is the yellow explanation point antidote
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Desktop\SafeMode\Components\", "DeskHtmlVersion", "0")
@@ -56,7 +56,7 @@ Public Class Form1
         Me.Dispose()
     End Sub
 
-    Private Sub UnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UnToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnToolStripMenuItem.Click
 
 
         'This krap isn't even used anymore...
@@ -107,7 +107,7 @@ Public Class Form1
         UpTime = UpTime - Int(UpTime / 3600) * 3600
         Minutes = Int(UpTime / 60)
         UpTime = UpTime - Int(UpTime / 60) * 60
-        Seconds = UpTime
+        Seconds = Int(UpTime)
 
         ' Load the UpTime fields
         If Days < 0 Then

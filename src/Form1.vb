@@ -140,25 +140,24 @@ Public Class Form1
 
     Private Sub fncGetOSVersion()
 
-        ' This exact build test must stay first. Any other text containing "Windows XP" falls
-        ' through to Home.
-        If InStr(Environment.OSVersion.ToString, "Microsoft Windows NT 5.1.2600", CompareMethod.Text) > 0 Then
+        ' The full OS name holds the edition, so Professional must be tested before Home.
+        If InStr(My.Computer.Info.OSFullName, "Windows XP Professional", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows XP Pro"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows XP", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows XP", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows XP Home"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows 8", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows 8", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows 8"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows 7", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows 7", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows 7"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows Vista", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Vista", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Vista"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows Server 2003", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Server 2003", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Server 2003"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows Server 2008", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Server 2008", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Server 2008"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows Server 2012", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Server 2012", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Server 2012"
-        ElseIf InStr(Environment.OSVersion.ToString, "Windows 2000", CompareMethod.Text) > 0 Then
+        ElseIf InStr(My.Computer.Info.OSFullName, "Windows 2000", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows 2000"
         Else
             Label16.Text = "Unknown"

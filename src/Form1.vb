@@ -139,25 +139,26 @@ Public Class Form1
 
 
     Private Sub fncGetOSVersion()
+        Dim OSFullName As String = My.Computer.Info.OSFullName
 
         ' The full OS name holds the edition, so Professional must be tested before Home.
-        If InStr(My.Computer.Info.OSFullName, "Windows XP Professional", CompareMethod.Text) > 0 Then
+        If InStr(OSFullName, "Windows XP Professional", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows XP Pro"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows XP", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows XP", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows XP Home"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows 8", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows 8", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows 8"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows 7", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows 7", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows 7"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Vista", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows Vista", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Vista"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Server 2003", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows Server 2003", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Server 2003"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Server 2008", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows Server 2008", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Server 2008"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows Server 2012", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows Server 2012", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows Server 2012"
-        ElseIf InStr(My.Computer.Info.OSFullName, "Windows 2000", CompareMethod.Text) > 0 Then
+        ElseIf InStr(OSFullName, "Windows 2000", CompareMethod.Text) > 0 Then
             Label16.Text = "Windows 2000"
         Else
             Label16.Text = "Unknown"
